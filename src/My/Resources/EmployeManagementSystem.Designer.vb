@@ -1,0 +1,138 @@
+Namespace My.Resources
+'''<summary>
+'''  A strongly-typed resource class, for looking up localized strings, etc.
+'''</summary>
+<Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"), _
+ Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+ Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(), _
+ Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+Friend Module Resources
+
+    Private resourceMan As Global.System.Resources.ResourceManager
+
+    Private resourceCulture As Global.System.Globalization.CultureInfo
+
+    '''<summary>
+    '''  Returns the cached ResourceManager instance used by this class.
+    '''</summary>
+    <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+        Get
+            If Object.ReferenceEquals(resourceMan, Nothing) Then
+                Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("lordatia.Resources", GetType(Resources).Assembly)
+                resourceMan = temp
+            End If
+            Return resourceMan
+        End Get
+    End Property
+
+    '''<summary>
+    '''  Overrides the current thread's CurrentUICulture property for all
+    '''  resource lookups using this strongly typed resource class.
+    '''</summary>
+    <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Friend Property Culture() As Global.System.Globalization.CultureInfo
+        Get
+            Return resourceCulture
+        End Get
+        Set(ByVal value As Global.System.Globalization.CultureInfo)
+            resourceCulture = value
+        End Set
+    End Property
+
+    '''<summary>
+    '''  Looks up a localized resource of type System.Drawing.Bitmap.
+    '''</summary>
+    Friend ReadOnly Property _1321343779_decrypted() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("_1321343779_decrypted", resourceCulture)
+            Return CType(obj, System.Drawing.Bitmap)
+        End Get
+    End Property
+
+    '''<summary>
+    '''  Looks up a localized resource of type System.Drawing.Bitmap.
+    '''</summary>
+    Friend ReadOnly Property _1411571827_circle_info_more_information_detail__128() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("1411571827_circle_info_more-information_detail_-128", resourceCulture)
+            Return CType(obj, System.Drawing.Bitmap)
+        End Get
+    End Property
+
+    '''<summary>
+    '''  Looks up a localized resource of type System.Drawing.Bitmap.
+    '''</summary>
+    Friend ReadOnly Property addOser() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("addOser", resourceCulture)
+            Return CType(obj, System.Drawing.Bitmap)
+        End Get
+    End Property
+
+    '''<summary>
+    '''  Looks up a localized resource of type System.Drawing.Bitmap.
+    '''</summary>
+    Friend ReadOnly Property addOser1() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("addOser1", resourceCulture)
+            Return CType(obj, System.Drawing.Bitmap)
+        End Get
+    End Property
+
+    '''<summary>
+    '''  Looks up a localized resource of type System.Drawing.Bitmap.
+    '''</summary>
+    Friend ReadOnly Property ajax_loader() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("ajax-loader", resourceCulture)
+            Return CType(obj, System.Drawing.Bitmap)
+        End Get
+    End Property
+
+    '''<summary>
+    '''  Looks up a localized resource of type System.Drawing.Bitmap.
+    '''</summary>
+    Friend ReadOnly Property cna() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("cna", resourceCulture)
+            Return CType(obj, System.Drawing.Bitmap)
+        End Get
+    End Property
+
+    '''<summary>
+    '''  Looks up a localized resource of type System.Drawing.Bitmap.
+    '''</summary>
+    Friend ReadOnly Property cnf1() As System.Drawing.Bitmap
+        Get
+            Dim obj As Object = ResourceManager.GetObject("cnf1", resourceCulture)
+            Return CType(obj, System.Drawing.Bitmap)
+        End Get
+    End Property
+
+    '''<summary>
+    '''  Looks up a localized resource of type System.Drawing.Icon similar to (Icon).
+    '''</summary>
+    Friend ReadOnly Property icon() As System.Drawing.Icon
+        Get
+            Dim obj As Object = ResourceManager.GetObject("icon", resourceCulture)
+            Return CType(obj, System.Drawing.Icon)
+        End Get
+    End Property
+End Module
+End Namespace
+
+Namespace My
+<Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+ Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute(), _
+ Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+Friend Module MySettingsProperty
+
+    <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+    Friend ReadOnly Property Settings() As Global.lordatia.My.MySettings
+        Get
+            Return Global.lordatia.My.MySettings.Default
+        End Get
+    End Property
+End Module
+End Namespace
