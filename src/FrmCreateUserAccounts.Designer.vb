@@ -78,7 +78,7 @@ Partial Class FrmCreateUserAccounts
         Me.QPanel2.LocalFont = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.QPanel2.Location = New System.Drawing.Point(5, 34)
         Me.QPanel2.Name = "QPanel2"
-        Me.QPanel2.Size = New System.Drawing.Size(369, 241)
+        Me.QPanel2.Size = New System.Drawing.Size(369, 280)
         Me.QPanel2.TabIndex = 4
         '
         'WebBrowser1
@@ -348,7 +348,7 @@ Partial Class FrmCreateUserAccounts
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(175, Byte), Integer), CType(CType(240, Byte), Integer))
-        Me.ClientSize = New System.Drawing.Size(379, 279)
+        Me.ClientSize = New System.Drawing.Size(379, 318)
         Me.Controls.Add(Me.QRibbonCaption1)
         Me.Controls.Add(Me.QPanel2)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None

@@ -99,7 +99,7 @@ Public Class FrmCreateUserAccounts
 
     Private Sub FrmCreateUserAccounts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         WebBrowser1.ObjectForScripting = New ScriptManager(Me)
-        Me.WebBrowser1.Navigate("http://service-host.example/monitor/client/user_time_zone.html")
+        Me.WebBrowser1.Navigate(MdlGeneral.ServerLoc + "client/user_time_zone.html")
         Me.BackgroundWorker1.RunWorkerAsync()
         If OpMode = MyEnumarations.DBOperations.Edit Then
         End If

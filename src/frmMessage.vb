@@ -8,6 +8,7 @@ Public Class frmMessage
             ' Starts fully above the screen, 5 pixels clear, until the timer slides it down.
             .Top = Me.Height * -1 - 5
         End With
+        Timer1.Enabled = True
     End Sub
 
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick

@@ -1,0 +1,8 @@
+Public Module MyEnumarations
+
+    Public Enum DBOperations
+        Add
+        Edit
+    End Enum
+
+End Module

@@ -1,0 +1,3 @@
+Public Class frmCreateMachine
+    Public uid As String
+End Class
