@@ -3,24 +3,41 @@ Imports System.Runtime.ExceptionServices
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs the program's windows on a thread of their own with a message loop, as the program does, and
-''' answers the windows that they open the way a user would.
+''' Runs the program's windows on one thread with a message loop, as the program does (the
+''' synchronization context posts to the thread that made it), and answers the windows that they
+''' open the way a user would.
 ''' </summary>
 Friend Module Ui
+    Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly UiThread As Thread = StartUiThread()
+
+    Private Function StartUiThread() As Thread
+        Dim thread As New Thread(Sub()
+                                     SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                                     For Each job In Work.GetConsumingEnumerable()
+                                         job()
+                                     Next
+                                 End Sub)
+        thread.IsBackground = True
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.Start()
+        Return thread
+    End Function
 
     Sub Run(ByVal steps As Action)
         Dim failure As Exception = Nothing
-        Dim thread As New Thread(Sub()
-                                     SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-                                     Try
-                                         steps()
-                                     Catch ex As Exception
-                                         failure = ex
-                                     End Try
-                                 End Sub)
-        thread.SetApartmentState(ApartmentState.STA)
-        thread.Start()
-        thread.Join()
+        Using done As New ManualResetEventSlim()
+            Work.Add(Sub()
+                         Try
+                             steps()
+                         Catch ex As Exception
+                             failure = ex
+                         Finally
+                             done.Set()
+                         End Try
+                     End Sub)
+            done.Wait()
+        End Using
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
@@ -66,5 +83,12 @@ Friend Module Ui
                                             Return text
                                         End Function)
     End Function
+
+    ''' <summary>
+    ''' Raises one of the control's own events, such as a click, through its On... method.
+    ''' </summary>
+    Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {e})
+    End Sub
 
 End Module
