@@ -132,6 +132,30 @@ Public Class AccountTests
     End Sub
 
     <Fact>
+    Public Sub ChooseAccountGoesOnFromANewAccountToTheLogin()
+        Dim created As String = Nothing, login As String = Nothing
+        Ui.Run(Sub()
+                   Using main As New frmChooseAccount
+                       main.Show()
+                       login = Ui.WhenShown("FrmLogin",
+                                            Sub() created = Ui.WhenShown("FrmCreateUserAccounts", Sub() main.btnCreateAccount.PerformClick(),
+                                                                         Function(window)
+                                                                             Dim form = CType(window, FrmCreateUserAccounts)
+                                                                             Ui.WaitFor(Function() form.ComboBox1.Items.Count > 0)
+                                                                             form.ComboBox1.SelectedIndex = 0
+                                                                             Return Register(form, "jane01", "secret1", "jane@example.com", "0999999999")
+                                                                         End Function),
+                                            Function(window)
+                                                CType(CType(window, FrmLogin).QRibbonCaption1.Controls("CloseButton"), Button).PerformClick()
+                                                Return window.Text
+                                            End Function)
+                   End Using
+               End Sub)
+        Assert.StartsWith("Congratulations!!!", created)
+        Assert.Equal("Login", login)
+    End Sub
+
+    <Fact>
     Public Sub LoginRefusals()
         Dim messages As New List(Of String)
         Ui.Run(Sub()
