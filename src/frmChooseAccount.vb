@@ -13,9 +13,11 @@ Public Class frmChooseAccount
 
     Private Sub btnCreateAccount_Click(sender As System.Object, e As System.EventArgs) Handles btnCreateAccount.Click
         MdlGeneral.NewAccountCreatedSuccess = False
-        With New FrmCreateUserAccounts
-            .ShowDialog(Me)
-        End With
+        ' Disposed at once: under Mono a WebBrowser left for the finalizer shuts down the browser
+        ' engine that a newer window's WebBrowser is using.
+        Using create As New FrmCreateUserAccounts
+            create.ShowDialog(Me)
+        End Using
         ' A new account goes on to the login.
         If MdlGeneral.NewAccountCreatedSuccess Then
             btnLogin.PerformClick()
