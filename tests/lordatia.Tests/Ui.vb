@@ -9,9 +9,8 @@ Imports System.Runtime.ExceptionServices
 ''' </summary>
 Friend Module Ui
     Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
-    Private ReadOnly UiThread As Thread = StartUiThread()
 
-    Private Function StartUiThread() As Thread
+    Sub New()
         Dim thread As New Thread(Sub()
                                      SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
                                      For Each job In Work.GetConsumingEnumerable()
@@ -21,8 +20,7 @@ Friend Module Ui
         thread.IsBackground = True
         thread.SetApartmentState(ApartmentState.STA)
         thread.Start()
-        Return thread
-    End Function
+    End Sub
 
     Sub Run(ByVal steps As Action)
         Dim failure As Exception = Nothing
