@@ -9,6 +9,6 @@ dotnet build src -o out/lordatia -v q -nologo
 dotnet build stubs/AccountService -o out/AccountService -v q -nologo
 mono out/AccountService/AccountService.exe "$port" &
 trap 'kill $!' EXIT
-sed -i "s#http://service-host.example/monitor/#http://127.0.0.1:$port/#" out/lordatia/lordatia.exe.config
+sed -i "s#<value>http://[^<]*</value>#<value>http://127.0.0.1:$port/</value>#" out/lordatia/lordatia.exe.config
 export MONO_IOMAP=all
 if [ -n "$DISPLAY" ]; then mono out/lordatia/lordatia.exe; else xvfb-run -a mono out/lordatia/lordatia.exe; fi
