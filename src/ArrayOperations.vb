@@ -160,11 +160,11 @@ Public Class ArrayOperations
                     COUNTER += 1
                 End If
             Next
-            ' With two or more items the text after the last "|" is cut, so "a|b|" becomes "a|b".
+            ' With two or more items the text after the last separator is cut, so "a|b|" becomes "a|b".
             ' A single item keeps its trailing separator.
             If Not Result = "" And COUNTER > 1 Then
 
-                Result = Result.Substring(0, Result.LastIndexOf("|"))
+                Result = Result.Substring(0, Result.LastIndexOf(Seperator))
 
             End If
 

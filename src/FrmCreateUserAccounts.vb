@@ -21,10 +21,6 @@ Public Class FrmCreateUserAccounts
         End If
     End Function
 
-    Private Function SqlText(ByVal value As String) As String
-        Return value.Replace("\", "\\").Replace("'", "''")
-    End Function
-
     Private Sub QButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QButton1.Click
 
         Try
@@ -72,7 +68,7 @@ Public Class FrmCreateUserAccounts
 
                 If OpMode = MyEnumarations.DBOperations.Add Then
                 Else
-                    MessageBox.Show("Account details modified successfully", "Watch My System", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Msg.ShowExclamationMessage("Account details were not modified")
                 End If
             End If
 
@@ -180,7 +176,7 @@ Public Class FrmCreateUserAccounts
             rando.GetBytes(randomBytes)
             Dim code As Int64 = 1000 + (BitConverter.ToUInt32(randomBytes, 0) Mod 98999UI), result As String = "0"
             Dim nvc As New Collections.Specialized.NameValueCollection
-            nvc.Add("query", "select * from login where upper(username)='" & SqlText(User_name.Trim.ToUpper) & "'")
+            nvc.Add("value", User_name.Trim.ToUpper)
             nvc.Add("field", "username")
             result = MdlGeneral.GetAResponse(MdlGeneral.ServerLoc + "client\readValue.php", nvc)
             If Not result.Trim = "no" Then
@@ -189,7 +185,7 @@ Public Class FrmCreateUserAccounts
                 Exit Sub
             End If
             nvc = New Collections.Specialized.NameValueCollection
-            nvc.Add("query", "select * from login where upper(email)='" & SqlText(email.Trim.ToUpper) & "'")
+            nvc.Add("value", email.Trim.ToUpper)
             nvc.Add("field", "email")
             result = MdlGeneral.GetAResponse(MdlGeneral.ServerLoc + "client\readValue.php", nvc)
             If Not result.Trim = "no" Then
@@ -198,7 +194,7 @@ Public Class FrmCreateUserAccounts
                 Exit Sub
             End If
             nvc = New Collections.Specialized.NameValueCollection
-            nvc.Add("query", "select * from login where upper(mob)='" & SqlText(mob.Trim.ToUpper) & "'")
+            nvc.Add("value", mob.Trim.ToUpper)
             nvc.Add("field", "mob")
             result = MdlGeneral.GetAResponse(MdlGeneral.ServerLoc + "client\readValue.php", nvc)
             If Not result.Trim = "no" Then
@@ -208,7 +204,7 @@ Public Class FrmCreateUserAccounts
             End If
             Me.BackgroundWorker2.ReportProgress(1)
             nvc = New Collections.Specialized.NameValueCollection
-            nvc.Add("query1", "insert into login(username,password,email,mob,act_code,time_zone,install_date,account_type) values ('" & SqlText(User_name) & "','" & SqlText(password) & "','" & SqlText(email) & "','" & SqlText(mob) & "'," & code.ToString & ",'" & SqlText(timezone) & "',NOW(),'FREE')")
+            nvc.Add("mob", mob)
             nvc.Add("time_zone", timezone)
             nvc.Add("TO", email)
             nvc.Add("UN", User_name)

@@ -56,7 +56,8 @@ Public Class FrmLogin
     Private Sub BackgroundWorker1_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             Dim reqparm As New Specialized.NameValueCollection
-            reqparm.Add("query", "select * from login where username='" & Username.Replace("'", "''") & "' and password='" & pwd.Replace("'", "''") & "'")
+            reqparm.Add("UN", Username)
+            reqparm.Add("PWD", pwd)
             Dim response As String = GetAResponse(ServerLoc + "client\authenticate.php", reqparm)
             If response.Contains("uid") Then
                 My.Setting.uid = response.Replace("uid", "")

@@ -1,6 +1,7 @@
 ' Stand-in for the account service that the client talks to, which can't be had here. It keeps the
-' accounts in an SQLite file, runs the SQL that the client sends, and writes the activation e-mail to
-' mail.txt in its folder instead of sending it. Usage: AccountService PORT
+' accounts in an SQLite file, with each password as a salted hash, looks up and stores the values that
+' the client sends, and writes the activation e-mail to mail.txt in its folder instead of sending it.
+' Usage: AccountService PORT
 
 Public Module AccountService
 
@@ -24,6 +25,16 @@ Public Module AccountService
         Database = New SqliteConnection("Data Source=" & Path.Combine(Folder, "accounts.db"))
         Database.Open()
         Execute("create table if not exists login (uid integer primary key autoincrement, username text, password text, email text, mob text, act_code integer, time_zone text, install_date text, account_type text, activated integer not null default 0)")
+        ' Passwords that an earlier start kept as plain text are hashed in place.
+        Dim plain As New Dictionary(Of Object, String)
+        Using query = Command("select uid, password from login where instr(password, ':') = 0"), reader = query.ExecuteReader()
+            Do While reader.Read()
+                plain.Add(reader("uid"), reader("password").ToString)
+            Loop
+        End Using
+        For Each account In plain
+            Execute("update login set password = @PWD where uid = @uid", "@PWD", HashPassword(account.Value), "@uid", account.Key)
+        Next
         Dim listener As New HttpListener()
         listener.Prefixes.Add(Address)
         listener.Start()
@@ -48,8 +59,8 @@ Public Module AccountService
             ' The client's backslashes arrive as slashes, and getTimezones with a doubled slash.
             Select Case context.Request.Url.AbsolutePath.TrimStart("/"c)
                 Case "client/authenticate.php"
-                    Dim account = FirstRow(fields("query"))
-                    If account Is Nothing Then
+                    Dim account = FirstRow("select * from login where username = @UN", "@UN", fields("UN"))
+                    If account Is Nothing OrElse Not PasswordMatches(fields("PWD"), account("password").ToString) Then
                         answer = "no"
                     ElseIf CLng(account("activated")) = 1 Then
                         answer = "uid" & account("uid").ToString
@@ -57,10 +68,14 @@ Public Module AccountService
                         answer = "ai"
                     End If
                 Case "client/readValue.php"
-                    Dim row = FirstRow(fields("query"))
-                    answer = If(row Is Nothing, "no", row(fields("field")).ToString)
+                    ' The client sends the value upper-cased, and the field to look it up in.
+                    Dim column = fields("field")
+                    If Not {"username", "email", "mob"}.Contains(column) Then Throw New ArgumentException("Unknown field " & column)
+                    Dim row = FirstRow("select * from login where upper(" & column & ") = @value", "@value", fields("value"))
+                    answer = If(row Is Nothing, "no", row(column).ToString)
                 Case "client/register.php"
-                    Execute(fields("query1"))
+                    Execute("insert into login(username,password,email,mob,act_code,time_zone,install_date,account_type) values (@UN,@PWD,@TO,@mob,@CODE,@time_zone,NOW(),'FREE')",
+                            "@UN", fields("UN"), "@PWD", HashPassword(fields("PWD")), "@TO", fields("TO"), "@mob", fields("mob"), "@CODE", fields("CODE"), "@time_zone", fields("time_zone"))
                     answer = Execute("select last_insert_rowid()").ToString
                     SendActivationMail(fields("TO"), fields("UN"), fields("CODE"))
                 Case "client/activate.php"
@@ -96,10 +111,43 @@ Public Module AccountService
     End Sub
 
     ''' <summary>
+    ''' A random salt and the password's PBKDF2 hash with it, as "salt:hash" in Base64.
+    ''' </summary>
+    Private Function HashPassword(ByVal password As String) As String
+        Dim salt(15) As Byte
+        Using random As New Security.Cryptography.RNGCryptoServiceProvider()
+            random.GetBytes(salt)
+        End Using
+        Return Convert.ToBase64String(salt) & ":" & Convert.ToBase64String(Derive(password, salt))
+    End Function
+
+    Private Function PasswordMatches(ByVal password As String, ByVal stored As String) As Boolean
+        Dim parts = stored.Split(":"c)
+        Return Convert.ToBase64String(Derive(password, Convert.FromBase64String(parts(0)))) = parts(1)
+    End Function
+
+    Private Function Derive(ByVal password As String, ByVal salt As Byte()) As Byte()
+        Using pbkdf2 As New Security.Cryptography.Rfc2898DeriveBytes(password, salt, 100000, Security.Cryptography.HashAlgorithmName.SHA256)
+            Return pbkdf2.GetBytes(32)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' The SQL as a command, with its parameters given as name, value pairs.
+    ''' </summary>
+    Private Function Command(ByVal sql As String, ByVal ParamArray parameters() As Object) As SqliteCommand
+        Dim result As New SqliteCommand(sql, Database)
+        For i = 0 To parameters.Length - 1 Step 2
+            result.Parameters.AddWithValue(CStr(parameters(i)), parameters(i + 1))
+        Next
+        Return result
+    End Function
+
+    ''' <summary>
     ''' The first row that the query returns, as column names and values, or Nothing.
     ''' </summary>
-    Private Function FirstRow(ByVal sql As String) As Dictionary(Of String, Object)
-        Using command As New SqliteCommand(sql, Database), reader = command.ExecuteReader()
+    Private Function FirstRow(ByVal sql As String, ByVal ParamArray parameters() As Object) As Dictionary(Of String, Object)
+        Using query = Command(sql, parameters), reader = query.ExecuteReader()
             If Not reader.Read() Then Return Nothing
             Return Enumerable.Range(0, reader.FieldCount).ToDictionary(Function(i) reader.GetName(i), Function(i) reader.GetValue(i), StringComparer.OrdinalIgnoreCase)
         End Using
@@ -110,12 +158,9 @@ Public Module AccountService
     ''' first value of a query.
     ''' </summary>
     Private Function Execute(ByVal sql As String, ByVal ParamArray parameters() As Object) As Object
-        Using command As New SqliteCommand(sql, Database)
-            For i = 0 To parameters.Length - 1 Step 2
-                command.Parameters.AddWithValue(CStr(parameters(i)), parameters(i + 1))
-            Next
-            If sql.TrimStart().StartsWith("select", StringComparison.OrdinalIgnoreCase) Then Return command.ExecuteScalar()
-            Return command.ExecuteNonQuery()
+        Using query = Command(sql, parameters)
+            If sql.TrimStart().StartsWith("select", StringComparison.OrdinalIgnoreCase) Then Return query.ExecuteScalar()
+            Return query.ExecuteNonQuery()
         End Using
     End Function
 

@@ -124,9 +124,10 @@ Public Class AccountTests
         Assert.Equal("frank01", lordatia.My.MySettings.Default.UN)
         Using database As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(Folder, "accounts.db"))
             database.Open()
-            Dim query As New Mono.Data.Sqlite.SqliteCommand("select time_zone || '|' || account_type || '|' || email from login where username = @name", database)
+            ' The password is kept only as a salted hash.
+            Dim query As New Mono.Data.Sqlite.SqliteCommand("select time_zone || '|' || account_type || '|' || email || '|' || instr(password, 'secret1') from login where username = @name", database)
             query.Parameters.AddWithValue("@name", "frank01")
-            Assert.Equal(zone & "|FREE|frank@example.com", query.ExecuteScalar())
+            Assert.Equal(zone & "|FREE|frank@example.com|0", query.ExecuteScalar())
         End Using
         Assert.Contains(File.ReadAllLines(Path.Combine(Folder, "mail.txt")), Function(line) line.Contains("client/activate.php?UN=frank01&CODE="))
     End Sub
@@ -200,6 +201,9 @@ Public Class AccountTests
                    messages.Add(Register(form, "ivan01", "secret1", "ivan@example", "0888888888"))
                    messages.Add(Register(form, "ivan01", "secret1", "ivan@example.com", "08888x8888"))
                    messages.Add(Register(form, "ivan01", "secret1", "ivan@example.com", "0888888888"))
+                   form.OpMode = MyEnumarations.DBOperations.Edit
+                   form.ComboBox1.SelectedIndex = 0
+                   messages.Add(Register(form, "ivan01", "secret1", "ivan@example.com", "0888888888"))
                    form.Close()
                End Sub)
         Assert.Equal("txtAdminPassword", focused)
@@ -208,7 +212,8 @@ Public Class AccountTests
                       "Username length should be in between 6-11",
                       "Invalid E-Mail address",
                       "Invalid Mobile Number. Please enter a valid one.",
-                      "Please select your time zone."}, messages)
+                      "Please select your time zone.",
+                      "Account details were not modified"}, messages)
     End Sub
 
     <Fact>

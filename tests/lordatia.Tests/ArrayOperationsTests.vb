@@ -56,6 +56,9 @@ Public Class ArrayOperationsTests
         Assert.Equal("a|b", lordatia.My.MySettings.Default.AppsBlocked)
         Assert.Equal({"a", ""}, SavedAndReadBack({"a"}))
         Assert.Equal({"a", "b", "c"}, SavedAndReadBack({"a", "b", "c"}))
+        ' A failed save shows a message that waits for a click, so the save runs aside and must end.
+        Assert.True(Tasks.Task.Run(Sub() ArrayOperations.SaveToFile({"a", "b"}, "", ",")).Wait(10000))
+        Assert.Equal({"a", "b"}, ArrayOperations.ReadFromFile("", ","))
     End Sub
 
 End Class
