@@ -169,8 +169,8 @@ Public Class ArrayOperations
             End If
 
             ' The joined list is written to the AppsBlocked user setting and saved at once.
-            MyApp.My.Setting.AppsBlocked = Result
-            MyApp.My.Setting.Save()
+            MyApp.My.Settings.AppsBlocked = Result
+            MyApp.My.Settings.Save()
 
         Catch ex As Exception
             Msg.ShowCriticalMessage("wR45345345-", ex)
@@ -185,7 +185,7 @@ Public Class ArrayOperations
         Try
 
             ' An empty setting splits into one empty string rather than an empty array.
-            Dim arrString As String() = MyApp.My.Setting.AppsBlocked.Split(Seperator)
+            Dim arrString As String() = MyApp.My.Settings.AppsBlocked.Split(Seperator)
             Return arrString
 
         Catch ex As Exception

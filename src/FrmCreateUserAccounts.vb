@@ -85,8 +85,8 @@ Public Class FrmCreateUserAccounts
         If OpMode = MyEnumarations.DBOperations.Edit Then
             Me.Text = "Change Password"
             Me.QButton1.Text = "Change"
-            Me.txtAdminUserName.Text = My.Setting.UN
-            Me.txtEmail.Text = My.Setting.email
+            Me.txtAdminUserName.Text = My.Settings.UN
+            Me.txtEmail.Text = My.Settings.email
             Me.txtAdminPassword.Focus()
         Else
             Me.txtAdminUserName.Focus()
@@ -212,11 +212,11 @@ Public Class FrmCreateUserAccounts
             nvc.Add("CODE", CStr(code))
             Dim res = MdlGeneral.GetAResponse(MdlGeneral.ServerLoc + "client\register.php", nvc)
             If IsNumeric(res.Trim) Then
-                My.Setting.PW = password
-                My.Setting.UN = User_name
-                My.Setting.uid = res
-                My.Setting.appID = ""
-                My.Setting.Save()
+                My.Settings.PW = password
+                My.Settings.UN = User_name
+                My.Settings.uid = res
+                My.Settings.appID = ""
+                My.Settings.Save()
                 MdlGeneral.NewAccountCreatedSuccess = True
                 Me.BackgroundWorker2.ReportProgress(2, "Congratulations!!! User Account Created Successfully. Follow the link on activation e-mail to activate your account. Then log in to your account and add this machine.")
 

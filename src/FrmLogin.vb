@@ -22,7 +22,7 @@ Public Class FrmLogin
         Try
 
             InitializeComponent()
-            If My.Setting.IsTrailVersion = True Then
+            If My.Settings.IsTrailVersion = True Then
                 MyAppState = MyAppStates.EvaluationMode
             Else
                 MyAppState = MyAppStates.FullVersion
@@ -60,11 +60,11 @@ Public Class FrmLogin
             reqparm.Add("PWD", pwd)
             Dim response As String = GetAResponse(ServerLoc + "client\authenticate.php", reqparm)
             If response.Contains("uid") Then
-                My.Setting.uid = response.Replace("uid", "")
-                My.Setting.UN = Username
-                My.Setting.PW = pwd
-                My.Setting.Save()
-                BackgroundWorker1.ReportProgress(1, My.Setting.uid)
+                My.Settings.uid = response.Replace("uid", "")
+                My.Settings.UN = Username
+                My.Settings.PW = pwd
+                My.Settings.Save()
+                BackgroundWorker1.ReportProgress(1, My.Settings.uid)
 
             ElseIf response = "no" Then
                 BackgroundWorker1.ReportProgress(0, "Invalid user name or password")

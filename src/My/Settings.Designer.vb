@@ -92,11 +92,4 @@ Namespace My
             End Get
         End Property
     End Class
-
-    ''' <summary>
-    ''' The forms reach the settings as My.Setting.
-    ''' </summary>
-    Friend Module MySettingProperty
-        Friend ReadOnly Property Setting() As MySettings = MySettings.Default
-    End Module
 End Namespace
