@@ -5,7 +5,7 @@ Public Class ArrayOperations
     ''' </summary>
     ''' <param name="Arr"> Array to work on</param>
     ''' <param name="Position">Position of element to delete</param>
-    Public Shared Sub DeleteElementAt(ByRef Arr() As String, ByVal Position As String)
+    Public Shared Sub DeleteElementAt(ByRef Arr() As String, ByVal Position As Integer)
         Try
             Dim I As Integer
 
@@ -21,8 +21,7 @@ Public Class ArrayOperations
                 ' With two elements, (Position + 1) Mod 2 picks the one to keep: position 0 keeps
                 ' index 1 and position 1 keeps index 0.
                 NewArr(0) = Arr((Position + 1) Mod 2)
-                Dim las = NewArr
-                Arr = las
+                Arr = NewArr
                 Exit Sub
             End If
             ' Tmp holds Length - 1 items. The first loop copies the items before Position, and the
@@ -34,7 +33,6 @@ Public Class ArrayOperations
             For I = Position To Arr.Length - 2
                 Tmp(I) = Arr(I + 1)
             Next I
-            ReDim Arr(Tmp.Length)
             Arr = Tmp
         Catch ex As Exception
             Msg.ShowCriticalMessage("ARR-343434-", ex)
@@ -98,20 +96,20 @@ Public Class ArrayOperations
         Try
             ' A Nothing or empty array becomes a one-element array holding Element.
             If Arr Is Nothing Then
-                Dim las As String()
-                ReDim las(0)
-                Arr = las
-                las(0) = Element
+                Dim NewArr As String()
+                ReDim NewArr(0)
+                Arr = NewArr
+                NewArr(0) = Element
                 Return Arr
 
             End If
 
             If Arr.Length = 0 Then
-                Dim las As String()
-                ReDim las(0)
+                Dim NewArr As String()
+                ReDim NewArr(0)
 
-                las(0) = Element
-                Arr = las
+                NewArr(0) = Element
+                Arr = NewArr
                 Return Arr
 
             End If
@@ -123,11 +121,10 @@ Public Class ArrayOperations
             End If
 
             If Arr.Length = 1 Then
-                Dim las(1) As String
-                las(0) = Arr(0)
-                las(1) = Element
-                Dim naDE = las
-                Arr = naDE
+                Dim NewArr(1) As String
+                NewArr(0) = Arr(0)
+                NewArr(1) = Element
+                Arr = NewArr
                 Return Arr
             End If
 
@@ -144,7 +141,7 @@ Public Class ArrayOperations
         End Try
     End Function
 
-    Public Shared Sub SaveToFile(ByVal Arr() As String, ByVal FileNAme As String, Optional ByVal Seperator As String = "|")
+    Public Shared Sub SaveToFile(ByVal Arr() As String, ByVal FileName As String, Optional ByVal Seperator As String = "|")
 
         Try
 
