@@ -9,7 +9,7 @@ Class AccountInfo
     ''' catches.
     ''' </summary>
     <System.Runtime.InteropServices.DllImport("shell32.dll", EntryPoint:="#261", CharSet:=System.Runtime.InteropServices.CharSet.Unicode, PreserveSig:=False)> _
-    Public Shared Sub GetUserTilePath(ByVal username As String, ByVal whatever As UInt32, _
+    Public Shared Sub GetUserTilePath(ByVal username As String, ByVal flags As UInt32, _
       ByVal picpath As System.Text.StringBuilder, ByVal maxLength As Integer)
     End Sub
 

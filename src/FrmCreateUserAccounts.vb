@@ -5,7 +5,7 @@ Imports System.ComponentModel
 
 Public Class FrmCreateUserAccounts
     Public OpMode As MyEnumarations.DBOperations = MyEnumarations.DBOperations.Add
-    Dim temp() As String
+    Dim timeZones() As String
     Public myTimezone As String
     Dim gottimeZone As Boolean
     Dim User_name, password, mob, timezone, email As String
@@ -124,7 +124,7 @@ Public Class FrmCreateUserAccounts
             If res = "" Then
                 Exit Sub
             End If
-            temp = res.Split("|")
+            timeZones = res.Split("|")
             gottimeZone = True
         Catch ex As Exception
 
@@ -138,7 +138,7 @@ Public Class FrmCreateUserAccounts
 
             If gottimeZone = True Then
                 ComboBox1.Items.Clear()
-                For Each var In temp
+                For Each var In timeZones
 
                     If Not var.Trim = "" Then ComboBox1.Items.Add(var)
 
